@@ -1,0 +1,7 @@
+Module Inicio
+
+    Sub Main()
+        Application.Run(New FEvaluacionDocente(My.Settings.ConnectionString))
+    End Sub
+
+End Module

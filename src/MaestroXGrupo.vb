@@ -1,0 +1,3 @@
+Public Class MaestroXGrupo
+
+End Class
