@@ -186,8 +186,11 @@ Public Class FEvaluacionDocente
         'Se despliega el mensaje para espera.
         Me.MostrarPanelEspera(True)
 
-        ' Rows from every current cycle are appended to the same five grids, one cycle after
-        ' another.
+        ' The rows of an earlier run are removed first; then rows from every current cycle are
+        ' appended to the same five grids, one cycle after another.
+        For Each dgv As DataGridView In {dgvGrupos, dgvInscripcion, dgvMaterias, dgvMaestros, dgvMatXGpo}
+            dgv.Rows.Clear()
+        Next
         For Each rowCiclo As DataRow In DTCiclosVigentes.Rows
             MostrarInformacionXCiclo(rowCiclo("cicloEscolar"), rowCiclo("periodo"))
         Next
@@ -229,9 +232,8 @@ Public Class FEvaluacionDocente
 
     Private Function ConsultarEvaluacionDocente(ciclo As String, periodo As String) As DataSet
 
-        Dim DSDatos As DataSet = ConsultasSQL.ObtenerEvaluacionDocente(ciclo, periodo)
-
         Try
+            Dim DSDatos As DataSet = ConsultasSQL.ObtenerEvaluacionDocente(ciclo, periodo)
             ' Rows(0) is read only after the check that rows exist. A first cell of "-1" is
             ' treated as a query error, not as data.
             If (DSDatos.Tables.Count = 0 OrElse DSDatos.Tables(0).Rows.Count = 0) Then

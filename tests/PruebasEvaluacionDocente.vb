@@ -51,9 +51,11 @@ Public Class PruebasEvaluacionDocente
     <Fact>
     Public Sub GenerarLlenaLasCincoPestanasConCadaGrupoUnaVez()
         Abrir()
-        Clic("b_iniciar")
-        ' Four group rows in the current cycles, one group with two teachers: three groups.
-        Assert.Equal({"3", "4", "3", "3", "4"}, {"lab_grupos", "lab_inscripcion", "lab_materias", "lab_maestros", "lab_maestrosxgrupo"}.Select(Function(n) Ver(n).Text))
+        ' Four group rows in the current cycles, one group with two teachers: three groups. A second click shows them again, not twice.
+        For vez = 1 To 2
+            Clic("b_iniciar")
+            Assert.Equal({"3", "4", "3", "3", "4"}, {"lab_grupos", "lab_inscripcion", "lab_materias", "lab_maestros", "lab_maestrosxgrupo"}.Select(Function(n) Ver(n).Text))
+        Next
         Assert.All({"grupos", "inscripcion", "materias", "maestros", "materiasxgrupo"}, Sub(n) Assert.True(Ver("b_exportar_" & n).Visible))
         Assert.Empty(avisos)
     End Sub
@@ -109,6 +111,17 @@ Public Class PruebasEvaluacionDocente
         Clic("b_iniciar")
         Assert.Equal({"SIN RESULTADOS", "INFORMACIÓN INCOMPLETA"}, avisos)
         Assert.Equal({"1", "1"}, {Ver("lab_grupos").Text, Ver("lab_inscripcion").Text})
+    End Sub
+
+    <Fact>
+    Public Sub GenerarConUnaConsultaQueFallaAvisaYPermiteReintentar()
+        ' The server can't answer the query: its evaluation tables are missing.
+        Dim carpeta = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        File.WriteAllText(Path.Combine(carpeta, "ciclos.csv"), $"cicloEscolar,periodo,vigente{vbLf}C1,1,1")
+        Abrir(carpeta)
+        Clic("b_iniciar")
+        Assert.Equal({"ERROR"}, avisos)
+        Assert.True(Ver("b_iniciar").Enabled)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
