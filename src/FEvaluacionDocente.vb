@@ -212,7 +212,7 @@ Public Class FEvaluacionDocente
         If (DSData Is Nothing) Then Exit Sub
 
         '2.- Generar listado de grupos con la informacion de la consulta en el DT        
-        Dim listadoGrupos As List(Of Grupo) = GenerarListaDeGrupos(DSData.Tables(2))
+        Dim listadoGrupos As List(Of Grupo) = GenerarListaDeGrupos(DSData.Tables(evaluacion.grupos))
 
         'Realizar validaciones
         If (Not ValidarInformacion(DSData, listadoGrupos, ciclo, periodo)) Then Exit Sub
@@ -220,13 +220,13 @@ Public Class FEvaluacionDocente
         '3.- Mostrar en DGVs la informacion 
         InsertarGruposEnDGVMaterias(listadoGrupos)
 
-        ' The result-set order is fixed: 0 enrollment, 1 subjects, 2 groups (shown through the
-        ' Grupo list), 3 teachers, 4 teachers per group.
-        InsertarDTEnDGV(DSData.Tables(0), Me.dgvInscripcion)
-        InsertarDTEnDGV(DSData.Tables(1), Me.dgvMaterias)
+        ' The result-set order is fixed, as evaluacion lists it; the groups are shown through the
+        ' Grupo list.
+        InsertarDTEnDGV(DSData.Tables(evaluacion.inscritos), Me.dgvInscripcion)
+        InsertarDTEnDGV(DSData.Tables(evaluacion.materias), Me.dgvMaterias)
 
-        InsertarDTEnDGV(DSData.Tables(3), Me.dgvMaestros)
-        InsertarDTEnDGV(DSData.Tables(4), Me.dgvMatXGpo)
+        InsertarDTEnDGV(DSData.Tables(evaluacion.maestros), Me.dgvMaestros)
+        InsertarDTEnDGV(DSData.Tables(evaluacion.maestrosxgrupo), Me.dgvMatXGpo)
 
     End Sub
 
@@ -269,9 +269,9 @@ Public Class FEvaluacionDocente
 
         ' The cycle is accepted only when all five tables have rows and at least one group was
         ' built.
-        Dim Valido As Boolean = (DS IsNot Nothing AndAlso Validar(DS.Tables(0)) AndAlso
-                                 Validar(DS.Tables(1)) AndAlso Validar(DS.Tables(2)) AndAlso
-                                 Validar(DS.Tables(3)) AndAlso Validar(DS.Tables(4)) AndAlso
+        Dim Valido As Boolean = (DS IsNot Nothing AndAlso Validar(DS.Tables(evaluacion.inscritos)) AndAlso
+                                 Validar(DS.Tables(evaluacion.materias)) AndAlso Validar(DS.Tables(evaluacion.grupos)) AndAlso
+                                 Validar(DS.Tables(evaluacion.maestros)) AndAlso Validar(DS.Tables(evaluacion.maestrosxgrupo)) AndAlso
                                  listadoGrupos IsNot Nothing) And
                                  (listadoGrupos.Count > 0)
 
