@@ -21,7 +21,7 @@ Module ConsultasSQL
 
     Friend Function ObtenerEvaluacionDocente(ciclo As String, periodo As String) As DataSet
 
-        Dim DT As New DataSet
+        Dim DS As New DataSet
 
         Using cn As New SqlClient.SqlConnection(sqlconexion)
             Using cmd As New SqlClient.SqlCommand("Consultas_Evaluacion_Docente", cn)
@@ -36,10 +36,10 @@ Module ConsultasSQL
                 Using adp As New SqlClient.SqlDataAdapter(cmd)
                     cn.Open()
                     ' Each result set becomes its own table; Using closes the opened connection.
-                    adp.Fill(DT)
+                    adp.Fill(DS)
                 End Using
             End Using
         End Using
-        Return DT
+        Return DS
     End Function
 End Module

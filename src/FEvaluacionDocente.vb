@@ -218,7 +218,7 @@ Public Class FEvaluacionDocente
         If (Not ValidarInformacion(DSData, listadoGrupos, ciclo, periodo)) Then Exit Sub
 
         '3.- Mostrar en DGVs la informacion 
-        InsertarGruposEnDGVMaterias(listadoGrupos)
+        InsertarGruposEnDGVGrupos(listadoGrupos)
 
         ' The result-set order is fixed, as evaluacion lists it; the groups are shown through the
         ' Grupo list.
@@ -294,7 +294,7 @@ Public Class FEvaluacionDocente
         Return listaGrupos
     End Function
 
-    Private Sub InsertarGruposEnDGVMaterias(listaGrupos As List(Of Grupo))
+    Private Sub InsertarGruposEnDGVGrupos(listaGrupos As List(Of Grupo))
 
         For Each itemGrupo As Grupo In listaGrupos
             ' The argument order must match the designer columns: ClaveMateria, ClaveGrupo,
