@@ -347,7 +347,7 @@ Public Class FEvaluacionDocente
         Next
 
         ' For example, rows ("C1", "1") and ("C1", "2") display as "C1 - 1, C1 - 2".
-        lbCicloPeriodo.Text = String.Join(", ", listaCiclosPeriodo.ToArray)
+        lbCicloPeriodo.Text = String.Join(", ", listaCiclosPeriodo)
 
     End Sub
 
@@ -395,7 +395,6 @@ Public Class FEvaluacionDocente
         'Si tiene informacion
 
         Dim IsInfo As Boolean = (dgv IsNot Nothing AndAlso dgv.RowCount > 0)
-        Dim NRegistros As String = If(IsInfo, dgv.RowCount.ToString(), "0")
 
         'Cambiar Visibilidad
         dgv.Visible = IsInfo
