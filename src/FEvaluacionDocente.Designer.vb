@@ -361,7 +361,7 @@ Partial Class FEvaluacionDocente
         Me.bExMatxGpo.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.bExMatxGpo.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.bExMatxGpo.Location = New System.Drawing.Point(666, 442)
-        Me.bExMatxGpo.Name = "b_exportar_materiasxgrupo"
+        Me.bExMatxGpo.Name = "b_exportar_maestrosxgrupo"
         Me.bExMatxGpo.Size = New System.Drawing.Size(41, 36)
         Me.bExMatxGpo.TabIndex = 6
         Me.ToolTip1.SetToolTip(Me.bExMatxGpo, "Exportar Materias")

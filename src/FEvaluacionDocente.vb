@@ -153,7 +153,7 @@ Public Class FEvaluacionDocente
 
     End Sub
 
-    Private Sub b_exportar_materiasxgrupo_Click(sender As Object, e As EventArgs) Handles bExMatxGpo.Click
+    Private Sub b_exportar_maestrosxgrupo_Click(sender As Object, e As EventArgs) Handles bExMatxGpo.Click
 
         Try
 

@@ -56,7 +56,7 @@ Public Class PruebasEvaluacionDocente
             Clic("b_iniciar")
             Assert.Equal({"3", "4", "3", "3", "4"}, {"lab_grupos", "lab_inscripcion", "lab_materias", "lab_maestros", "lab_maestrosxgrupo"}.Select(Function(n) Ver(n).Text))
         Next
-        Assert.All({"grupos", "inscripcion", "materias", "maestros", "materiasxgrupo"}, Sub(n) Assert.True(Ver("b_exportar_" & n).Visible))
+        Assert.All({"grupos", "inscripcion", "materias", "maestros", "maestrosxgrupo"}, Sub(n) Assert.True(Ver("b_exportar_" & n).Visible))
         Assert.Empty(avisos)
     End Sub
 
@@ -64,7 +64,7 @@ Public Class PruebasEvaluacionDocente
     Public Sub ExportarEscribeElLibroDeCadaPestanaYOcultaSuBoton()
         Abrir()
         Clic("b_iniciar")
-        For Each n In {"grupos", "inscripcion", "materias", "maestros", "materiasxgrupo"}
+        For Each n In {"grupos", "inscripcion", "materias", "maestros", "maestrosxgrupo"}
             Clic("b_exportar_" & n)
             Assert.False(Ver("b_exportar_" & n).Visible)
         Next
